@@ -34,7 +34,7 @@ Public Class CarsDataSetTests
     End Sub
 
     <Fact>
-    Public Sub RejectsDuplicateMissingAndTooLongKeys()
+    Public Sub RejectsDuplicateMissingAndTooLongValues()
         Dim cars As CarsDataSet = NewCars()
         Assert.Throws(Of ConstraintException)(Function() cars.CarSize.AddCarSizeRow("Other", "C", 1, 1))
         Assert.Throws(Of NoNullAllowedException)(Sub() cars.CarSize.AddCarSizeRow(cars.CarSize.NewCarSizeRow()))
