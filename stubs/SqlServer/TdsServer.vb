@@ -42,40 +42,36 @@ Public Class TdsServer
             Dim stream As NetworkStream = client.GetStream()
             Dim type As Byte
             Dim message As Byte() = Nothing
-            Do
-                Try
+            Try
+                Do
                     ReadMessage(stream, type, message)
-                Catch ex As IOException
-                    Exit Do
-                End Try
-                Dim reply As New BinaryWriter(New MemoryStream())
-                Select Case type
-                    Case 18
-                        ' VERSION at offset 11, 6 bytes; ENCRYPTION at offset 17, 1 byte: 2, not supported.
-                        reply.Write(New Byte() {0, 0, 11, 0, 6, 1, 0, 17, 0, 1, &HFF, 16, 0, 0, 0, 0, 0, 2})
-                    Case 16
-                        WriteLoginAck(reply)
-                    Case 1, 3
-                        Dim status As UShort = 0
-                        Try
-                            If type = 1 Then
-                                Dim start As Integer = BitConverter.ToInt32(message, 0)
-                                Execute(reply, Encoding.Unicode.GetString(message, start, message.Length - start), {}, &HFD)
-                            Else
-                                ExecuteSql(reply, message)
-                            End If
-                        Catch ex As Exception
-                            WriteError(reply, ex)
-                            status = 2
-                        End Try
-                        WriteDone(reply, If(type = 1, &HFD, &HFE), status, 0, 0)
-                End Select
-                Try
+                    Dim reply As New BinaryWriter(New MemoryStream())
+                    Select Case type
+                        Case 18
+                            ' VERSION at offset 11, 6 bytes; ENCRYPTION at offset 17, 1 byte: 2, not supported.
+                            reply.Write(New Byte() {0, 0, 11, 0, 6, 1, 0, 17, 0, 1, &HFF, 16, 0, 0, 0, 0, 0, 2})
+                        Case 16
+                            WriteLoginAck(reply)
+                        Case 1, 3
+                            Dim status As UShort = 0
+                            Try
+                                If type = 1 Then
+                                    Dim start As Integer = BitConverter.ToInt32(message, 0)
+                                    Execute(reply, Encoding.Unicode.GetString(message, start, message.Length - start), {}, &HFD)
+                                Else
+                                    ExecuteSql(reply, message)
+                                End If
+                            Catch ex As Exception
+                                WriteError(reply, ex)
+                                status = 2
+                            End Try
+                            WriteDone(reply, If(type = 1, &HFD, &HFE), status, 0, 0)
+                    End Select
                     Send(stream, CType(reply.BaseStream, MemoryStream).ToArray())
-                Catch ex As IOException
-                    Exit Do
-                End Try
-            Loop
+                Loop
+            Catch ex As IOException
+                ' The client has gone.
+            End Try
         End Using
     End Sub
 
