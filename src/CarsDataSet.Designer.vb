@@ -591,7 +591,10 @@ Public Class CarsDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overloads Function AddVehicleRow(ByVal Inv_ID As String, ByVal Manuf_Name As String, ByVal Model As String, ByVal parentCarSizeRowByVehicle_FK00 As CarSizeRow) As VehicleRow
             Dim rowVehicleRow As VehicleRow = CType(Me.NewRow,VehicleRow)
-            Dim columnValuesArray() As Object = New Object() {Inv_ID, Manuf_Name, Model, parentCarSizeRowByVehicle_FK00(1)}
+            Dim columnValuesArray() As Object = New Object() {Inv_ID, Manuf_Name, Model, Nothing}
+            If (Not (parentCarSizeRowByVehicle_FK00) Is Nothing) Then
+                columnValuesArray(3) = parentCarSizeRowByVehicle_FK00(1)
+            End If
             rowVehicleRow.ItemArray = columnValuesArray
             Me.Rows.Add(rowVehicleRow)
             Return rowVehicleRow

@@ -82,10 +82,12 @@ Public Class CarSizeTableAdapterTests
     End Sub
 
     <Fact>
-    Public Sub InsertRejectsAMissingOrDuplicateSizeCode()
+    Public Sub InsertRejectsAMissingDuplicateOrTooLongSizeCode()
         adapter.Insert("Small", "R1", 20, 0.1)
         Assert.Throws(Of ArgumentNullException)(Function() adapter.Insert("Small", Nothing, 20, 0.1))
         Assert.Throws(Of SqlException)(Function() adapter.Insert("Other", "R1", 1, 1))
+        Assert.Throws(Of SqlException)(Function() adapter.Insert("Other", "r1", 1, 1))
+        Assert.Throws(Of SqlException)(Function() adapter.Insert("Other", "R10", 1, 1))
         Assert.Equal("Small", adapter.GetData().FindBySizeCode("R1").Size)
     End Sub
 End Class

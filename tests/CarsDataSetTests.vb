@@ -31,6 +31,7 @@ Public Class CarsDataSetTests
         cars.CarSize.RemoveCarSizeRow(compact)
         Assert.Null(cars.CarSize.FindBySizeCode("C"))
         Assert.Null(cars.Vehicle.FindByInv_ID("V2").CarSizeRow)
+        Assert.True(cars.Vehicle.AddVehicleRow("V4", "Fiat", "Panda", Nothing).IsCarSizeNull())
     End Sub
 
     <Fact>

@@ -16,7 +16,10 @@ Public Class TdsServer
     Public Sub New(ByVal scriptPath As String, ByVal port As Integer)
         _database = New SqliteConnection("Data Source=:memory:")
         _database.Open()
-        Using command As New SqliteCommand("ATTACH DATABASE ':memory:' AS dbo;" & File.ReadAllText(scriptPath), _database)
+        ' SQLite keeps no length of a T-SQL char(n) column and compares it with case, unlike SQL Server and the
+        ' Collation it reports: each such column gets a CHECK of its length and COLLATE NOCASE.
+        Dim script As String = Regex.Replace(File.ReadAllText(scriptPath), "(\[?\w+\]?)\s+(n?(var)?char\((\d+)\))", "$1 $2 COLLATE NOCASE CHECK (length($1) <= $4)", RegexOptions.IgnoreCase)
+        Using command As New SqliteCommand("ATTACH DATABASE ':memory:' AS dbo;" & script, _database)
             command.ExecuteNonQuery()
         End Using
         _listener = New TcpListener(IPAddress.Loopback, port)
