@@ -59,7 +59,7 @@ Namespace CarsDataSetTableAdapters
                 Dim i As Integer = 0
                 Do While (i < Me.CommandCollection.Length)
                     If (Not (Me.CommandCollection(i)) Is Nothing) Then
-                        CType(Me.CommandCollection(i),Global.System.Data.SqlClient.SqlCommand).Connection = value
+                        Me.CommandCollection(i).Connection = value
                     End If
                     i = (i + 1)
                 Loop
@@ -211,29 +211,29 @@ Namespace CarsDataSetTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
         Public Overloads Overridable Function Delete(ByVal Original_Size As String, ByVal Original_SizeCode As String, ByVal Original_DailyRate As Global.System.Nullable(Of Double), ByVal Original_MileageRate As Global.System.Nullable(Of Double)) As Integer
             If (Original_Size Is Nothing) Then
-                Me.Adapter.DeleteCommand.Parameters(0).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(0).Value = 1
                 Me.Adapter.DeleteCommand.Parameters(1).Value = Global.System.DBNull.Value
             Else
-                Me.Adapter.DeleteCommand.Parameters(0).Value = CType(0,Object)
-                Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_Size,String)
+                Me.Adapter.DeleteCommand.Parameters(0).Value = 0
+                Me.Adapter.DeleteCommand.Parameters(1).Value = Original_Size
             End If
             If (Original_SizeCode Is Nothing) Then
                 Throw New Global.System.ArgumentNullException("Original_SizeCode")
             Else
-                Me.Adapter.DeleteCommand.Parameters(2).Value = CType(Original_SizeCode,String)
+                Me.Adapter.DeleteCommand.Parameters(2).Value = Original_SizeCode
             End If
             If (Original_DailyRate.HasValue = true) Then
-                Me.Adapter.DeleteCommand.Parameters(3).Value = CType(0,Object)
-                Me.Adapter.DeleteCommand.Parameters(4).Value = CType(Original_DailyRate.Value,Double)
+                Me.Adapter.DeleteCommand.Parameters(3).Value = 0
+                Me.Adapter.DeleteCommand.Parameters(4).Value = Original_DailyRate.Value
             Else
-                Me.Adapter.DeleteCommand.Parameters(3).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(3).Value = 1
                 Me.Adapter.DeleteCommand.Parameters(4).Value = Global.System.DBNull.Value
             End If
             If (Original_MileageRate.HasValue = true) Then
-                Me.Adapter.DeleteCommand.Parameters(5).Value = CType(0,Object)
-                Me.Adapter.DeleteCommand.Parameters(6).Value = CType(Original_MileageRate.Value,Double)
+                Me.Adapter.DeleteCommand.Parameters(5).Value = 0
+                Me.Adapter.DeleteCommand.Parameters(6).Value = Original_MileageRate.Value
             Else
-                Me.Adapter.DeleteCommand.Parameters(5).Value = CType(1,Object)
+                Me.Adapter.DeleteCommand.Parameters(5).Value = 1
                 Me.Adapter.DeleteCommand.Parameters(6).Value = Global.System.DBNull.Value
             End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
@@ -258,20 +258,20 @@ Namespace CarsDataSetTableAdapters
             If (Size Is Nothing) Then
                 Me.Adapter.InsertCommand.Parameters(0).Value = Global.System.DBNull.Value
             Else
-                Me.Adapter.InsertCommand.Parameters(0).Value = CType(Size,String)
+                Me.Adapter.InsertCommand.Parameters(0).Value = Size
             End If
             If (SizeCode Is Nothing) Then
                 Throw New Global.System.ArgumentNullException("SizeCode")
             Else
-                Me.Adapter.InsertCommand.Parameters(1).Value = CType(SizeCode,String)
+                Me.Adapter.InsertCommand.Parameters(1).Value = SizeCode
             End If
             If (DailyRate.HasValue = true) Then
-                Me.Adapter.InsertCommand.Parameters(2).Value = CType(DailyRate.Value,Double)
+                Me.Adapter.InsertCommand.Parameters(2).Value = DailyRate.Value
             Else
                 Me.Adapter.InsertCommand.Parameters(2).Value = Global.System.DBNull.Value
             End If
             If (MileageRate.HasValue = true) Then
-                Me.Adapter.InsertCommand.Parameters(3).Value = CType(MileageRate.Value,Double)
+                Me.Adapter.InsertCommand.Parameters(3).Value = MileageRate.Value
             Else
                 Me.Adapter.InsertCommand.Parameters(3).Value = Global.System.DBNull.Value
             End If
@@ -297,47 +297,47 @@ Namespace CarsDataSetTableAdapters
             If (Size Is Nothing) Then
                 Me.Adapter.UpdateCommand.Parameters(0).Value = Global.System.DBNull.Value
             Else
-                Me.Adapter.UpdateCommand.Parameters(0).Value = CType(Size,String)
+                Me.Adapter.UpdateCommand.Parameters(0).Value = Size
             End If
             If (SizeCode Is Nothing) Then
                 Throw New Global.System.ArgumentNullException("SizeCode")
             Else
-                Me.Adapter.UpdateCommand.Parameters(1).Value = CType(SizeCode,String)
+                Me.Adapter.UpdateCommand.Parameters(1).Value = SizeCode
             End If
             If (DailyRate.HasValue = true) Then
-                Me.Adapter.UpdateCommand.Parameters(2).Value = CType(DailyRate.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(2).Value = DailyRate.Value
             Else
                 Me.Adapter.UpdateCommand.Parameters(2).Value = Global.System.DBNull.Value
             End If
             If (MileageRate.HasValue = true) Then
-                Me.Adapter.UpdateCommand.Parameters(3).Value = CType(MileageRate.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(3).Value = MileageRate.Value
             Else
                 Me.Adapter.UpdateCommand.Parameters(3).Value = Global.System.DBNull.Value
             End If
             If (Original_Size Is Nothing) Then
-                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(4).Value = 1
                 Me.Adapter.UpdateCommand.Parameters(5).Value = Global.System.DBNull.Value
             Else
-                Me.Adapter.UpdateCommand.Parameters(4).Value = CType(0,Object)
-                Me.Adapter.UpdateCommand.Parameters(5).Value = CType(Original_Size,String)
+                Me.Adapter.UpdateCommand.Parameters(4).Value = 0
+                Me.Adapter.UpdateCommand.Parameters(5).Value = Original_Size
             End If
             If (Original_SizeCode Is Nothing) Then
                 Throw New Global.System.ArgumentNullException("Original_SizeCode")
             Else
-                Me.Adapter.UpdateCommand.Parameters(6).Value = CType(Original_SizeCode,String)
+                Me.Adapter.UpdateCommand.Parameters(6).Value = Original_SizeCode
             End If
             If (Original_DailyRate.HasValue = true) Then
-                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(0,Object)
-                Me.Adapter.UpdateCommand.Parameters(8).Value = CType(Original_DailyRate.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(7).Value = 0
+                Me.Adapter.UpdateCommand.Parameters(8).Value = Original_DailyRate.Value
             Else
-                Me.Adapter.UpdateCommand.Parameters(7).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(7).Value = 1
                 Me.Adapter.UpdateCommand.Parameters(8).Value = Global.System.DBNull.Value
             End If
             If (Original_MileageRate.HasValue = true) Then
-                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(0,Object)
-                Me.Adapter.UpdateCommand.Parameters(10).Value = CType(Original_MileageRate.Value,Double)
+                Me.Adapter.UpdateCommand.Parameters(9).Value = 0
+                Me.Adapter.UpdateCommand.Parameters(10).Value = Original_MileageRate.Value
             Else
-                Me.Adapter.UpdateCommand.Parameters(9).Value = CType(1,Object)
+                Me.Adapter.UpdateCommand.Parameters(9).Value = 1
                 Me.Adapter.UpdateCommand.Parameters(10).Value = Global.System.DBNull.Value
             End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
