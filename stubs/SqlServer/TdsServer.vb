@@ -6,7 +6,8 @@
 ' @parameters read as SQLite, and the schema dbo is an attached SQLite database.
 Public Class TdsServer
 
-    ' The collation of the server's nvarchar columns and of its login: Latin1_General, LCID 1033.
+    ' The collation of the server's nvarchar columns and of its login: SQL_Latin1_General_CP1_CI_AS (LCID 1033, case
+    ' ignored, sort id 52), SQL Server's default.
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
     Private ReadOnly _database As SqliteConnection
